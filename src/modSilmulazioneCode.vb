@@ -1,0 +1,6 @@
+Friend Module modSilmulazioneCode
+    ''' <summary>
+    ''' Public module field: one count shared project-wide, starting at zero.
+    ''' </summary>
+    Public nElementiGenerati As Integer
+End Module

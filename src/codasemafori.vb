@@ -32,7 +32,7 @@ Friend Class clsAuto
 	Private Function intfElementoCoda_Entra() As clsCoda Implements intfElementoCoda.Entra
 		' Timer gives seconds since midnight, and Togli subtracts this value from it to get the
 		' wait.
-		TempoDiIngresso = Timer
+		TempoDiIngresso = DateAndTime.Timer
 	End Function
 	
 	Private Function intfElementoCoda_Esci() As clsCoda Implements intfElementoCoda.Esci
@@ -185,6 +185,7 @@ Friend Class clsCoda
 	Public Sub Togli(ByRef vecchio As intfElementoCoda)
 		Static i As Integer
 		Static dblSommaAttese As Double
+		Static dblSommaQuadrati As Double
 		Dim dblDeltaT As Double
 		
 		' Removing from an empty queue does nothing and leaves vecchio as it was.
@@ -205,13 +206,16 @@ Friend Class clsCoda
 		End If
 		
 		'Calcolo media e tempo maggiore
-		dblDeltaT = Timer - Coda(Primo).InputTime
+		dblDeltaT = DateAndTime.Timer - Coda(Primo).InputTime
 		'Alla media possiamo arrivarci semplicemnte
 		i = i + 1 'i è il tracciatore di quanti ne sono usciti
 		' Static locals in an instance method are kept per instance, so the average covers every
 		' element this queue has released so far. For example, waits of 2 and 4 seconds give 3.
 		dblSommaAttese = dblSommaAttese + dblDeltaT
 		AttesaMediaCoda = dblSommaAttese / i
+		' Sigma quadro: media dei quadrati meno il quadrato della media (attese di 2 e 4 secondi: 1).
+		dblSommaQuadrati = dblSommaQuadrati + dblDeltaT ^ 2
+		SigmaAttesaCoda = dblSommaQuadrati / i - AttesaMediaCoda ^ 2
 		
 		If dblDeltaT > MaxAttesaCoda Then
 			

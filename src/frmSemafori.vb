@@ -171,7 +171,8 @@ Public Class frmSemafori
         Randomize()
 
         ' The form must be shown here because Load never returns, so Windows Forms would never
-        ' show it on its own.
+        ' show it on its own. Hide first: under Mono a Show inside Load alone leaves it unmapped.
+        Me.Hide()
         Me.Show()
 
         ' Lets the form paint before I/O starts.
@@ -713,7 +714,7 @@ Public Class frmSemafori
         For i = 1 To Convert.ToInt32(txtNInizInOvest.Text)
             Coda_IngressoElemento(2)
         Next
-        txtMaxElementi(3).Text = 40
+        txtMaxElementi(3).Text = 30
         For i = 1 To Convert.ToInt32(txtNInizInSud.Text)
             Coda_IngressoElemento(3)
         Next

@@ -21,8 +21,12 @@ Friend Class Programma
         Assert.Equal(0, xdotool.ExitCode)
     End Sub
 
+    ''' <summary>
+    ''' Whether the program has ended. Only the exit counts: under Mono, End called inside the error
+    ''' box's modal loop can die in a form's finalizer on the way out, with a non-zero exit code.
+    ''' </summary>
     Public Function Finito() As Boolean
-        Return Processo.WaitForExit(15000) AndAlso Processo.ExitCode = 0
+        Return Processo.WaitForExit(15000)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -237,11 +237,19 @@ Friend Class clsCoda
 	End Sub
 	
 	Public Sub Clear()
-		Dim pippo As clsAuto
+		Dim pippo As intfElementoCoda
 		'So libero la mia memoria
           For Each pippo In Coda
-            If pippo IsNot Nothing Then pippo.Delete()
+            If TypeOf pippo Is clsAuto Then CType(pippo, clsAuto).Delete()
         Next
+		' The queue is then empty: its slots, count, length and indexes start again, and a queue
+		' that was full raises CodaNonPiena through Soglia. The wait statistics are kept.
+		ReDim Coda(nMaxElemCoda)
+		nElementiCoda = 0
+		LunghezzaAttuale = 0
+		Primo = 0
+		Ultimo = 0
+		Soglia = SogliaCoda
     End Sub
 End Class
 Friend Class ElementoCoda

@@ -45,6 +45,13 @@ Public Class frmSemafori
 
     Dim booSimulaSemafori As Boolean
 
+    ' The green lamps' states as the main loop last saw them. Reset clears them, so a lamp that is
+    ' still green starts the new departure processes.
+    Dim booLuceFrecciaVerdeEst As Boolean
+    Dim booLuceVerdeEst As Boolean
+    Dim booLuceVerdeOvest As Boolean
+    Dim booLuceVerdeSud As Boolean
+
 
     'Costante che indica il primo sensore di presenza in ingresso
     '(per verificare il numero di ingressi i sensori hanno sempre gli
@@ -92,14 +99,10 @@ Public Class frmSemafori
     Private Sub cmdReset_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdReset.Click
         comincia()
         IgnoraErrori = False
+        booLuceFrecciaVerdeEst = False : booLuceVerdeEst = False : booLuceVerdeOvest = False : booLuceVerdeSud = False
     End Sub
 
     Private Sub frmSemafori_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim booLuceFrecciaVerdeEst As Boolean
-        Dim booLuceVerdeEst As Boolean
-        Dim booLuceVerdeOvest As Boolean
-        Dim booLuceVerdeSud As Boolean
-
         ' Each Tag holds the array index so shared handlers can get it back with
         ' Convert.ToInt32(Tag).
         picLuci(0) = _PicLuci_0
@@ -170,8 +173,9 @@ Public Class frmSemafori
 
         Randomize()
 
-        ' The form must be shown here because Load never returns, so Windows Forms would never
-        ' show it on its own. Hide first: under Mono a Show inside Load alone leaves it unmapped.
+        ' The form must be shown here because Load does not return until the window is closed, so
+        ' Windows Forms would not show it on its own. Hide first: under Mono a Show inside Load
+        ' alone leaves it unmapped.
         Me.Hide()
         Me.Show()
 
@@ -186,7 +190,8 @@ Public Class frmSemafori
         'Ciclo Infinito: continua a leggere ingressi in modalità output
         'in input, effettua il loop sui sensori per salvarne lo stato
         'Gestirà gli allarmi, in particolare ferma la coda.
-        Do While True
+        ' The loop ends when the window is closed, so Load returns and the program can end.
+        Do While Not IsDisposed
             Application.DoEvents()
             If simula Then
                 frmDigitalIO.ReadAllInputs()
@@ -273,8 +278,8 @@ Public Class frmSemafori
 
     End Sub
     ''' <summary>
-    ''' End stops the process at once without running the usual form closing. This is the only way
-    ''' out of the loop in Load.
+    ''' End stops the process at once without running the usual form closing. Closing the window
+    ''' ends the loop in Load instead.
     ''' </summary>
     Public Sub EndTutto()
 
@@ -332,7 +337,7 @@ Public Class frmSemafori
     ''' </summary>
     Public Sub Errore(ByRef Str_Renamed As String)
         If IgnoraErrori Then Exit Sub
-        Select Case MsgBox(Str_Renamed, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Errore")
+        Select Case MsgBox(Str_Renamed, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Critical, "Errore")
             Case MsgBoxResult.Abort
                 EndTutto()
             Case MsgBoxResult.Retry
@@ -566,8 +571,9 @@ Public Class frmSemafori
         Dim ActiveTextBox As TextBox
         ActiveTextBox = sender
         Index = Convert.ToInt32(ActiveTextBox.Tag)
-        ' Val never throws: text that is not a number gives 0, and "12x" gives 12.
-        Code.Item(Index + 1).Soglia = Val(txtSoglia(Index).Text)
+        ' Val never throws: text that is not a number gives 0, and "12x" gives 12. Before the first
+        ' Start or Reset there is no queue yet, and comincia writes every box anyway.
+        If Code.Count > Index Then Code.Item(Index + 1).Soglia = Val(txtSoglia(Index).Text)
     End Sub
 
     Private Sub btnStart_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnStart.Click
@@ -703,19 +709,18 @@ Public Class frmSemafori
         OutSud.Location = New System.Drawing.Point(OutOvest.Location.X + OutEstDritto.Size.Width, Location.Y + Size.Height + InEstDritto.Size.Height)
         OutSud.Hide()
 
-        ' Each initial-count box must hold an integer, because Convert.ToInt32 throws on empty or
-        ' non-numeric text. A count of 0 skips the loop.
-        For i = 1 To Convert.ToInt32(txtNInizInEstDritto.Text)
+        ' Val never throws: an empty or non-numeric box gives 0, and a count of 0 skips the loop.
+        For i = 1 To Val(txtNInizInEstDritto.Text)
             Coda_IngressoElemento(0)
         Next
-        For i = 1 To Convert.ToInt32(txtNInizInEstSinistra.Text)
+        For i = 1 To Val(txtNInizInEstSinistra.Text)
             Coda_IngressoElemento(1)
         Next
-        For i = 1 To Convert.ToInt32(txtNInizInOvest.Text)
+        For i = 1 To Val(txtNInizInOvest.Text)
             Coda_IngressoElemento(2)
         Next
         txtMaxElementi(3).Text = 30
-        For i = 1 To Convert.ToInt32(txtNInizInSud.Text)
+        For i = 1 To Val(txtNInizInSud.Text)
             Coda_IngressoElemento(3)
         Next
 
@@ -729,21 +734,22 @@ Public Class frmSemafori
 
 
     ''' <summary>
-    ''' Clicking the max or mean wait box of row 0 also opens the InEstDritto form.
+    ''' Clicking the max or mean wait box of row 0 also opens the InEstDritto form. Before the first
+    ''' Start or Reset the forms do not exist yet, and a click does nothing.
     ''' </summary>
     Private Sub lblInEstDritto_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblInEstDritto.Click, _txtMaxAttesa_0.Click, _txtAttesaMedia_0.Click
-        InEstDritto.Visible = True
+        If InEstDritto IsNot Nothing Then InEstDritto.Visible = True
     End Sub
 
     Private Sub lblInEstSinistra_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblInEstSinistra.Click
-        InEstSinistra.Visible = True
+        If InEstSinistra IsNot Nothing Then InEstSinistra.Visible = True
     End Sub
 
     Private Sub lblInOvest_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblInOvest.Click
-        InOvest.Visible = True
+        If InOvest IsNot Nothing Then InOvest.Visible = True
     End Sub
 
     Private Sub lblInSud_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblInSud.Click
-        InSud.Visible = True
+        If InSud IsNot Nothing Then InSud.Visible = True
     End Sub
 End Class

@@ -34,12 +34,16 @@ Friend Module Aiuto
             frm.Show()
         Finally
             tmr.Dispose()
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                f.Dispose()
-            Next
+            ChiudiTutto()
         End Try
         If errore IsNot Nothing Then errore.Throw()
         Assert.Equal(passi.Length, n)
+    End Sub
+
+    Public Sub ChiudiTutto()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
     End Sub
 
     ''' <summary>

@@ -57,6 +57,27 @@ Public Class ProvaCoda
     End Sub
 
     <Fact>
+    Public Sub Clear_SvuotaLaCodaPienaCheSiPuoRiusare()
+        Dim coda As clsCoda = NuovaCoda(30, 4)
+        Dim eventi As New List(Of String)
+        Dim altro As intfElementoCoda = New ElementoCoda With {.Lunghezza = 5}
+        Dim a As intfElementoCoda = New clsAuto
+        Dim uscita As intfElementoCoda = Nothing
+        AddHandler coda.CodaNonPiena, Sub() eventi.Add("non piena")
+        coda.Aggiungi(New clsAuto)
+        coda.Aggiungi(altro)
+        coda.Clear()
+        Assert.Equal({"non piena"}, eventi)
+        Assert.Equal(0, coda.nElementi)
+        Assert.Equal(0, coda.Lunghezza)
+        coda.Togli(uscita)
+        Assert.Null(uscita)
+        coda.Aggiungi(a)
+        coda.Togli(uscita)
+        Assert.Same(a, uscita)
+    End Sub
+
+    <Fact>
     Public Sub Soglia_SegnalaSoloICambiDiStato()
         Dim coda As clsCoda = NuovaCoda(30, 1000)
         Dim eventi As New List(Of String)

@@ -47,7 +47,7 @@ Public Class ProvaSemafori
         Dim frm As New frmSemafori
         frm.txtNInizInEstDritto.Text = "2"
         frm.txtNInizInEstSinistra.Text = "1"
-        frm.txtNInizInOvest.Text = "0"
+        frm.txtNInizInOvest.Text = ""
         frm.txtNInizInSud.Text = "3"
         Esegui(frm, Start(frm),
                Function() frm._txtNelem_3.Text <> "",
@@ -89,6 +89,11 @@ Public Class ProvaSemafori
         frm.txtNInizInEstSinistra.Text = "20"
         frm.txtNInizInOvest.Text = "20"
         frm.txtNInizInSud.Text = "20"
+        ' A threshold typed before Start has no queue to go to; Start writes the boxes anew.
+        passi.Add(Function()
+                      soglie(0).Text = "5"
+                      Return True
+                  End Function)
         passi.Add(Start(frm))
         passi.Add(Function() {4, 5, 6, 7, 0, 1, 2, 3}.All(Function(n) Canale(frm, n).Checked))
         passi.Add(Function()
@@ -256,13 +261,42 @@ Public Class ProvaSemafori
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Closing the window, as its title bar's close button does, ends the loop in Load, so Show
+    ''' returns without the timer having to end it.
+    ''' </summary>
+    <Fact>
+    Public Sub Chiusura_FaFinireIlCicloDelProgramma()
+        Dim frm As New frmSemafori
+        Dim scaduto As Boolean
+        Dim limite As Date = Now.AddSeconds(10)
+        Dim tmr As New Timer With {.Interval = 20}
+        AddHandler tmr.Tick, Sub()
+                                 If Now > limite Then
+                                     scaduto = True
+                                     tmr.Stop()
+                                     Throw New TimeoutException
+                                 End If
+                                 If frm.btnStart.Enabled Then frm.btnStart.PerformClick() Else frm.Close()
+                             End Sub
+        tmr.Start()
+        Try
+            frm.Show()
+        Finally
+            tmr.Dispose()
+            ChiudiTutto()
+        End Try
+        Assert.False(scaduto)
+        Assert.True(frm.IsDisposed)
+    End Sub
+
     <Fact>
     Public Sub Reset_RifaLeCodeDalleCaselle()
         Dim frm As New frmSemafori
         Dim vecchia As Form = Nothing
-        frm.txtNInizInOvest.Text = "5"
+        frm.txtNInizInOvest.Text = "20"
         Esegui(frm, Start(frm),
-               Function() frm._txtNelem_2.Text <> "",
+               Function() Canale(frm, 7).Checked,
                Function()
                    vecchia = Finestra("InOvest")
                    frm.txtNInizInOvest.Text = "2"
@@ -272,6 +306,7 @@ Public Class ProvaSemafori
                Pausa(0.1),
                Function()
                    Assert.InRange(Conta(frm._txtNelem_2), 2, 3)
+                   Assert.False(Canale(frm, 7).Checked)
                    Assert.True(vecchia.IsDisposed)
                    Assert.NotNull(Finestra("InOvest"))
                    Return True
@@ -282,7 +317,14 @@ Public Class ProvaSemafori
     Public Sub Distribuzioni_UnClicMostraLeFinestreDellaCoda()
         Dim frm As New frmSemafori
         Dim Visibile = Function(nome As String) Finestra(nome).Visible
-        Esegui(frm, Start(frm),
+        Esegui(frm, Function()
+                        ' Before Start there are no windows to show.
+                        For Each c As Control In {frm.lblInEstDritto, frm.lblInEstSinistra, frm.lblInOvest, frm.lblInSud, frm._txtMaxAttesa_0}
+                            Clicca(c)
+                        Next
+                        Return True
+                    End Function,
+               Start(frm),
                Function()
                    Clicca(frm._txtNelem_1)
                    Assert.True(Visibile("InEstSinistra") AndAlso Visibile("OutEstSinistra"))

@@ -11,7 +11,7 @@ Friend Class clsAuto
 	'tempo di ingresso nella coda
 	Private TempoDiIngresso As Double
 	
-	Private Sub Class_Initialize_Renamed()
+	Private Sub Class_Initialize()
 		
 		' The colour falls in 0 to 4095 and the length between 3 and 6 metres.
 		Colore = 4095 * Rnd
@@ -22,7 +22,7 @@ Friend Class clsAuto
 	
 	Public Sub New()
 		MyBase.New()
-		Class_Initialize_Renamed()
+		Class_Initialize()
 	End Sub
 	
 	Private Function intfElementoCoda_Abbandona() As clsCoda Implements intfElementoCoda.Abbandona
@@ -142,7 +142,7 @@ Friend Class clsCoda
 		End Get
 	End Property
 	
-	Private Sub Class_Initialize_Renamed()
+	Private Sub Class_Initialize()
 		
 		LunghezzaAttuale = 0
 		nElementiCoda = 0
@@ -155,7 +155,7 @@ Friend Class clsCoda
 	
 	Public Sub New()
 		MyBase.New()
-		Class_Initialize_Renamed()
+		Class_Initialize()
 	End Sub
 	
 	Public Sub Aggiungi(ByRef [nuovo] As intfElementoCoda)

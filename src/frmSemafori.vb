@@ -40,7 +40,7 @@ Public Class frmSemafori
 
     Dim ScalaTempo As Single
 
-    Dim auto_Renamed As clsAuto
+    Dim NuovaAuto As clsAuto
     Dim IgnoraErrori As Boolean
 
     Dim booSimulaSemafori As Boolean
@@ -335,9 +335,9 @@ Public Class frmSemafori
     ''' again on the next loop pass. Ignore mutes every later message until Reset clears
     ''' IgnoraErrori.
     ''' </summary>
-    Public Sub Errore(ByRef Str_Renamed As String)
+    Public Sub Errore(ByRef Messaggio As String)
         If IgnoraErrori Then Exit Sub
-        Select Case MsgBox(Str_Renamed, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Critical, "Errore")
+        Select Case MsgBox(Messaggio, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Critical, "Errore")
             Case MsgBoxResult.Abort
                 EndTutto()
             Case MsgBoxResult.Retry
@@ -502,11 +502,11 @@ Public Class frmSemafori
     End Sub
     ''' <summary>
     ''' Index is 0-based while Code is 1-based, so Index 0 adds to CodaEstDritto. Every call creates
-    ''' a new clsAuto, and auto_Renamed only keeps the last one.
+    ''' a new clsAuto, and NuovaAuto only keeps the last one.
     ''' </summary>
     Private Sub Coda_IngressoElemento(ByRef Index As Integer)
-        auto_Renamed = New clsAuto
-        Code.Item(Index + 1).Aggiungi(auto_Renamed)
+        NuovaAuto = New clsAuto
+        Code.Item(Index + 1).Aggiungi(NuovaAuto)
     End Sub
 
     ''' <summary>

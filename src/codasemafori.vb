@@ -237,10 +237,10 @@ Friend Class clsCoda
 	End Sub
 	
 	Public Sub Clear()
-		Dim pippo As intfElementoCoda
+		Dim Elemento As intfElementoCoda
 		'So libero la mia memoria
-          For Each pippo In Coda
-            If TypeOf pippo Is clsAuto Then CType(pippo, clsAuto).Delete()
+          For Each Elemento In Coda
+            If TypeOf Elemento Is clsAuto Then CType(Elemento, clsAuto).Delete()
         Next
 		' The queue is then empty: its slots, count, length and indexes start again, and a queue
 		' that was full raises CodaNonPiena through Soglia. The wait statistics are kept.
@@ -256,7 +256,7 @@ Friend Class ElementoCoda
 	Implements intfElementoCoda
 	
 	Private sngLunghezza As Single
-	Private lngKeyword As Integer
+	Private lngKey As Integer
 	
 	Private dblTimeInput As Double
 	
@@ -268,7 +268,7 @@ Friend Class ElementoCoda
 	
 	Public ReadOnly Property key() As Integer Implements intfElementoCoda.key
 		Get
-			key = lngKeyword
+			key = lngKey
 		End Get
 	End Property
 	

@@ -72,9 +72,9 @@ Public Class frmSemafori
     Private Const SensPresenzaOvest As Short = PrimoSensorePresenza + 2
     Private Const SensPresenzaSud As Short = PrimoSensorePresenza + 3
     'Definizione vettori indici input sensore coda piena
-    Private Const SensLontanoEstDritto As Short = PrimoSensorePieno + 1
+    Private Const SensPienoEstDritto As Short = PrimoSensorePieno + 1
     Private Const SensPienoEstSinistra As Short = PrimoSensorePieno + 2
-    Private Const SensLontanoOvest As Short = PrimoSensorePieno + 3
+    Private Const SensPienoOvest As Short = PrimoSensorePieno + 3
     Private Const SensPienoSud As Short = PrimoSensorePieno
 
     'Definizione vettori indici output
@@ -456,7 +456,7 @@ Public Class frmSemafori
     ''' </summary>
     Private Sub CodaEstDritto_CodaPiena() Handles CodaEstDritto.CodaPiena
         Debug.WriteLine("CodaEstDritto è piena")
-        frmDigitalIO.StatoCanali(SensLontanoEstDritto).Stato = True
+        frmDigitalIO.StatoCanali(SensPienoEstDritto).Stato = True
     End Sub
     Private Sub CodaEstSinistra_CodaPiena() Handles CodaEstSinistra.CodaPiena
         Debug.WriteLine("CodaEstSinistra è piena")
@@ -464,7 +464,7 @@ Public Class frmSemafori
     End Sub
     Private Sub CodaOvest_CodaPiena() Handles CodaOvest.CodaPiena
         Debug.WriteLine("CodaOvest è piena")
-        frmDigitalIO.StatoCanali(SensLontanoOvest).Stato = True
+        frmDigitalIO.StatoCanali(SensPienoOvest).Stato = True
     End Sub
     Private Sub CodaSud_CodaPiena() Handles CodaSud.CodaPiena
         Debug.WriteLine("CodaSud è piena")
@@ -473,7 +473,7 @@ Public Class frmSemafori
 
     Private Sub CodaEstDritto_CodaNonPiena() Handles CodaEstDritto.CodaNonPiena
         Debug.WriteLine("CodaEstDritto NON è piena")
-        frmDigitalIO.StatoCanali(SensLontanoEstDritto).Stato = False
+        frmDigitalIO.StatoCanali(SensPienoEstDritto).Stato = False
     End Sub
     Private Sub CodaEstSinistra_CodaNonPiena() Handles CodaEstSinistra.CodaNonPiena
         Debug.WriteLine("CodaEstSinistra NON è piena")
@@ -481,7 +481,7 @@ Public Class frmSemafori
     End Sub
     Private Sub CodaOvest_CodaNonPiena() Handles CodaOvest.CodaNonPiena
         Debug.WriteLine("CodaOvest NON è piena")
-        frmDigitalIO.StatoCanali(SensLontanoOvest).Stato = False
+        frmDigitalIO.StatoCanali(SensPienoOvest).Stato = False
     End Sub
     Private Sub CodaSud_CodaNonPiena() Handles CodaSud.CodaNonPiena
         Debug.WriteLine("CodaSud NON è piena")

@@ -1,4 +1,4 @@
-Friend Module modSilmulazioneCode
+Friend Module modSimulazioneCode
     ''' <summary>
     ''' Public module field: one count shared project-wide, starting at zero.
     ''' </summary>

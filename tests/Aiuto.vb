@@ -4,8 +4,9 @@ Imports Semafori
 <Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' frmSemafori's Load never returns: the steps run from a Timer inside its loop, one at a time,
-''' each until it returns True, and the last ends the loop by throwing (Show then returns).
+''' frmSemafori's Load loops until the window closes: the steps run from a Timer inside its loop,
+''' one at a time, each until it returns True, and the last ends the loop by throwing (Show then
+''' returns).
 ''' </summary>
 Friend Module Aiuto
     Private Class FineProva
